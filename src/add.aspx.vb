@@ -45,6 +45,8 @@ Partial Class admin_customimages_add
             For Each currentFile In RadUpload1.UploadedFiles
                 sourceDirectory = Server.MapPath("~/images/lookupimages/")
                 fileName = currentFile.GetName().ToString().ToLower()
+                ' A file that the FileExists handler saved under a numbered name is read under that name.
+                If savedFileNames.ContainsKey(currentFile) Then fileName = savedFileNames(currentFile)
                 Dim FilePath As String = Server.MapPath("~/images/lookupimages/" & fileName.ToString())
 
                 Dim buffer As [Byte]() = Nothing
@@ -59,18 +61,20 @@ Partial Class admin_customimages_add
                 ' AccountType.Text.
                 Passwordstate.AccountType.AddAccountType(AccountType.Text, fileName, buffer)
                 buffer = Nothing
+
+                ' Also copy image into mobile folder '
+                destinationDirectory = Server.MapPath("~/mobile/images/lookupimages/")
+                ' True overwrites an existing copy.
+                System.IO.File.Copy(sourceDirectory & Chr(92) & fileName.ToString(), destinationDirectory & Chr(92) & fileName.ToString(), True)
             Next
         End If
-
-        ' Also copy image into mobile folder '
-        destinationDirectory = Server.MapPath("~/mobile/images/lookupimages/")
-        ' sourceDirectory and fileName keep the values from the last loop pass, so only that file
-        ' is copied; True overwrites an existing copy.
-        System.IO.File.Copy(sourceDirectory & Chr(92) & fileName.ToString(), destinationDirectory & Chr(92) & fileName.ToString(), True)
 
         Response.Redirect("default.aspx")
     End Sub
 
+
+    ' The names that the FileExists handler saved uploads under, read by SaveButton_Click.
+    Private ReadOnly savedFileNames As New Dictionary(Of Telerik.Web.UI.UploadedFile, String)
 
     Protected Sub RadUpload1_FileExists(ByVal sender As Object, ByVal e As Telerik.Web.UI.Upload.UploadedFileEventArgs) Handles RadUpload1.FileExists
         Dim counter As Integer = 1
@@ -81,7 +85,7 @@ Partial Class admin_customimages_add
         ' that also exists.
         Dim targetFilePath As String = Path.Combine(targetFolder, uploadedFile.GetNameWithoutExtension() & counter.ToString() & uploadedFile.GetExtension())
 
-        While File.Exists(targetFilePath)
+        While File.Exists(targetFilePath.ToLower)
             System.Threading.Interlocked.Increment(counter)
             targetFilePath = Path.Combine(targetFolder, uploadedFile.GetNameWithoutExtension() & counter.ToString() & uploadedFile.GetExtension())
         End While
@@ -92,6 +96,7 @@ Partial Class admin_customimages_add
         End If
 
         uploadedFile.SaveAs(targetFilePath.ToString.ToLower)
+        savedFileNames(uploadedFile) = Path.GetFileName(targetFilePath).ToLower
     End Sub
 
 

@@ -43,6 +43,8 @@ Public Class PageTests
     <Fact>
     Public Sub SaveStoresAccountTypeAndCopiesImage()
         Using admin As New Site("admin")
+            ' With no file, Save stores and copies nothing.
+            Site.AssertRedirect(admin.PostBack(admin.Form(), "SaveButton", "Logo " & name), "/admin/customimages/default.aspx")
             ' An upper-case extension is allowed; the file is stored and read back lower-cased.
             Site.AssertRedirect(admin.PostBack(admin.Form(), "SaveButton", "Logo " & name, name.ToUpper() & ".PNG", image), "/admin/customimages/default.aspx")
 
@@ -70,17 +72,20 @@ Public Class PageTests
     <Fact>
     Public Sub ExistingNameIsSavedWithCounterAndFillsEmptyName()
         Dim secondImage As Byte() = {137, 80, 78, 71, 9}
+        Dim thirdImage As Byte() = {137, 80, 78, 71, 8, 8}
         Using admin As New Site("admin")
+            ' Upper-case names meet the lower-cased files already stored.
             admin.PostBack(admin.Form(), "SaveButton", name, name & ".png", image)
-            admin.PostBack(admin.Form(), "SaveButton", "", name & ".png", secondImage)
-            admin.PostBack(admin.Form(), "SaveButton", "", name & ".png", secondImage)
+            admin.PostBack(admin.Form(), "SaveButton", "", name.ToUpper() & ".png", secondImage)
+            admin.PostBack(admin.Form(), "SaveButton", "", name.ToUpper() & ".png", thirdImage)
 
             Assert.Equal(image, File.ReadAllBytes(Path.Combine(Site.ImagesFolder, name & ".png")))
-            Assert.Equal(secondImage, File.ReadAllBytes(Path.Combine(Site.ImagesFolder, name & "1.png")))
-            Assert.Equal(secondImage, File.ReadAllBytes(Path.Combine(Site.ImagesFolder, name & "2.png")))
-            Dim names As ICollection(Of String) = Site.AccountTypes(name).Keys
-            Assert.Contains(Path.Combine(Site.ImagesFolder, name & "1.png"), names)
-            Assert.Contains(Path.Combine(Site.ImagesFolder, name & "2.png"), names)
+            Dim rows As Dictionary(Of String, Byte()) = Site.AccountTypes(name)
+            For Each saved In {New With {.Counter = "1", .Image = secondImage}, New With {.Counter = "2", .Image = thirdImage}}
+                Assert.Equal(saved.Image, File.ReadAllBytes(Path.Combine(Site.ImagesFolder, name & saved.Counter & ".png")))
+                Assert.Equal(saved.Image, File.ReadAllBytes(Path.Combine(Site.MobileImagesFolder, name & saved.Counter & ".png")))
+                Assert.Equal(saved.Image, rows(Path.Combine(Site.ImagesFolder, name.ToUpper() & saved.Counter & ".png")))
+            Next
         End Using
     End Sub
 
