@@ -44,12 +44,12 @@ Partial Class admin_customimages_add
             Dim currentFile As Telerik.Web.UI.UploadedFile
             For Each currentFile In RadUpload1.UploadedFiles
                 sourceDirectory = Server.MapPath("~/images/lookupimages/")
-                fileName = currentFile.GetName().ToString().ToLower()
+                fileName = currentFile.GetName().ToLower()
                 ' A file that the FileExists handler saved under a numbered name is read under that name.
                 If savedFileNames.ContainsKey(currentFile) Then fileName = savedFileNames(currentFile)
-                Dim FilePath As String = Server.MapPath("~/images/lookupimages/" & fileName.ToString())
+                Dim FilePath As String = Server.MapPath("~/images/lookupimages/" & fileName)
 
-                Dim buffer As [Byte]() = Nothing
+                Dim buffer As Byte() = Nothing
                 ' If the file is not on disk, buffer stays Nothing and the account type is stored
                 ' without image bytes.
                 If File.Exists(FilePath) Then
@@ -65,7 +65,7 @@ Partial Class admin_customimages_add
                 ' Also copy image into mobile folder '
                 destinationDirectory = Server.MapPath("~/mobile/images/lookupimages/")
                 ' True overwrites an existing copy.
-                System.IO.File.Copy(sourceDirectory & Chr(92) & fileName.ToString(), destinationDirectory & Chr(92) & fileName.ToString(), True)
+                System.IO.File.Copy(sourceDirectory & "\" & fileName, destinationDirectory & "\" & fileName, True)
             Next
         End If
 
@@ -86,7 +86,7 @@ Partial Class admin_customimages_add
         Dim targetFilePath As String = Path.Combine(targetFolder, uploadedFile.GetNameWithoutExtension() & counter.ToString() & uploadedFile.GetExtension())
 
         While File.Exists(targetFilePath.ToLower)
-            System.Threading.Interlocked.Increment(counter)
+            counter += 1
             targetFilePath = Path.Combine(targetFolder, uploadedFile.GetNameWithoutExtension() & counter.ToString() & uploadedFile.GetExtension())
         End While
 
@@ -95,7 +95,7 @@ Partial Class admin_customimages_add
             AccountType.Text = targetFilePath
         End If
 
-        uploadedFile.SaveAs(targetFilePath.ToString.ToLower)
+        uploadedFile.SaveAs(targetFilePath.ToLower)
         savedFileNames(uploadedFile) = Path.GetFileName(targetFilePath).ToLower
     End Sub
 
