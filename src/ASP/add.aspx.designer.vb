@@ -1,4 +1,3 @@
-Imports System.Globalization
 Imports System.Web
 Imports System.Web.UI
 Imports System.Web.UI.HtmlControls
@@ -12,7 +11,7 @@ Namespace ASP
 
         Private Shared initialized As Boolean
         Private Shared stringResource As Object
-        Private Shared fileDependencies As Object
+        Private Shared wrappedFileDependencies As Object
 
         <DebuggerNonUserCode()>
         Public Sub New()
@@ -22,7 +21,7 @@ Namespace ASP
                 Dim dependencies(1) As String
                 dependencies(0) = "~/admin/customimages/add.aspx"
                 dependencies(1) = "~/admin/customimages/add.aspx.vb"
-                fileDependencies = GetWrappedFileDependencies(dependencies)
+                wrappedFileDependencies = GetWrappedFileDependencies(dependencies)
                 initialized = True
             End If
             Server.ScriptTimeout = 30000000
@@ -189,8 +188,7 @@ Namespace ASP
             AccountType = newTextBox
             newTextBox.ApplyStyleSheetSkin(Me)
             newTextBox.ID = "AccountType"
-            Dim textBoxWidth As Unit = New Unit(220.0R, UnitType.Pixel)
-            newTextBox.Width = textBoxWidth
+            newTextBox.Width = New Unit(220.0R, UnitType.Pixel)
             newTextBox.MaxLength = 50
             Return newTextBox
         End Function
@@ -336,16 +334,16 @@ Namespace ASP
             newLiteral.SetStaticString(0, vbCrLf & "            ")
             newLiteral.SetStaticString(1, vbCrLf & "            ")
             newLiteral.SetStaticString(2, vbCrLf & "            <br />" & vbCrLf & "        ")
-            AddHandler newLiteral.DataBinding, AddressOf __DataBind__control23
+            AddHandler newLiteral.DataBinding, AddressOf BindResultsItemLiteral
             Return newLiteral
         End Function
 
-        Public Sub __DataBind__control23(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub BindResultsItemLiteral(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim item As RepeaterItem
             Dim boundLiteral As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             item = CType(boundLiteral.BindingContainer, RepeaterItem)
-            boundLiteral.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(DataBinder.Eval(item.DataItem, "FileName")), CultureInfo.CurrentCulture))
-            boundLiteral.SetDataBoundString(1, Convert.ToString(DataBinder.Eval(item.DataItem, "ContentLength").ToString() & " bytes", CultureInfo.CurrentCulture))
+            boundLiteral.SetDataBoundString(0, HttpUtility.HtmlEncode(DataBinder.Eval(item.DataItem, "FileName")))
+            boundLiteral.SetDataBoundString(1, DataBinder.Eval(item.DataItem, "ContentLength").ToString() & " bytes")
         End Sub
 
         <DebuggerNonUserCode()>
@@ -420,17 +418,17 @@ Namespace ASP
             newLiteral.SetStaticString(1, vbCrLf & "            <br />" & vbCrLf & "            File Size:" & vbCrLf & "            ")
             newLiteral.SetStaticString(2, vbCrLf & "            <br />" & vbCrLf & "            Mime-type:" & vbCrLf & "            ")
             newLiteral.SetStaticString(3, vbCrLf & "            <br />" & vbCrLf & "            <br />" & vbCrLf & "        ")
-            AddHandler newLiteral.DataBinding, AddressOf __DataBind__control30
+            AddHandler newLiteral.DataBinding, AddressOf BindInvalidResultsItemLiteral
             Return newLiteral
         End Function
 
-        Public Sub __DataBind__control30(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub BindInvalidResultsItemLiteral(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim item As RepeaterItem
             Dim boundLiteral As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             item = CType(boundLiteral.BindingContainer, RepeaterItem)
-            boundLiteral.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(DataBinder.Eval(item.DataItem, "FileName")), CultureInfo.CurrentCulture))
-            boundLiteral.SetDataBoundString(1, Convert.ToString(DataBinder.Eval(item.DataItem, "ContentLength").ToString() & " bytes", CultureInfo.CurrentCulture))
-            boundLiteral.SetDataBoundString(2, Convert.ToString(DataBinder.Eval(item.DataItem, "ContentType").ToString(), CultureInfo.CurrentCulture))
+            boundLiteral.SetDataBoundString(0, HttpUtility.HtmlEncode(DataBinder.Eval(item.DataItem, "FileName")))
+            boundLiteral.SetDataBoundString(1, DataBinder.Eval(item.DataItem, "ContentLength").ToString() & " bytes")
+            boundLiteral.SetDataBoundString(2, DataBinder.Eval(item.DataItem, "ContentType").ToString())
         End Sub
 
         <DebuggerNonUserCode()>
@@ -618,7 +616,7 @@ Namespace ASP
             MyBase.FrameworkInitialize()
             Me.SetStringResourcePointer(stringResource, 0)
             BuildControlTree(Me)
-            AddWrappedFileDependencies(fileDependencies)
+            AddWrappedFileDependencies(wrappedFileDependencies)
             Request.ValidateInput()
         End Sub
 
